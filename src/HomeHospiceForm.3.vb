@@ -2,7 +2,7 @@ Imports FarPoint.Win.Spread.Model
 Imports pelnodexCalculateStructure
 Imports pelnodexCalculateStructure.modContractMeonRecord
 Imports pelnodexModels
-Imports pelnodexModCommon
+Imports cspModCommon
 
 Partial Public Class HomeHospiceForm
     Inherits DevComponents.DotNetBar.OfficeForm
@@ -25,7 +25,7 @@ Partial Public Class HomeHospiceForm
             hhR.Initialize()
             ' In this branch ojrEtc9 is read whole, not split on tabs. The first character is
             ' the kind, and a non-numeric kind or one below 1 falls back to "6".
-            hhR.baseKind = Left(ojrEtc9, 1)
+            hhR.baseKind = Strings.Left(ojrEtc9, 1)
             If Val(hhR.baseKind) < 1 Then hhR.baseKind = "6"
             hhR.Meonheo = Trim(Mid(ojrEtc9, 2))
             hhR.Meonheos = Split(hhR.Meonheo, "/")
@@ -117,9 +117,9 @@ Partial Public Class HomeHospiceForm
                 dtpDoctorTime2.Enabled = True
                 ' Format treats the digits as a number. For example, 20200915 with
                 ' "0000-00-00" gives 2020-09-15, and 1430 with "00:00" gives 14:30.
-                dtpDoctor1.Value = Format(myVal(Left(hhR.doctorSTime, 8)), "0000-00-00")
+                dtpDoctor1.Value = Format(myVal(Strings.Left(hhR.doctorSTime, 8)), "0000-00-00")
                 dtpDoctorTime1.Text = Format(myVal(Mid(hhR.doctorSTime, 9, 4)), "00:00")
-                dtpDoctor2.Value = Format(myVal(Left(hhR.doctorETime, 8)), "0000-00-00")
+                dtpDoctor2.Value = Format(myVal(Strings.Left(hhR.doctorETime, 8)), "0000-00-00")
                 dtpDoctorTime2.Text = Format(myVal(Mid(hhR.doctorETime, 9, 4)), "00:00")
 
             End If
@@ -131,9 +131,9 @@ Partial Public Class HomeHospiceForm
                 dtpNurseTime1.Enabled = True
                 dtpNurseTime2.Enabled = True
 
-                dtpNurse1.Value = Format(myVal(Left(hhR.nurseSTime, 8)), "0000-00-00")
+                dtpNurse1.Value = Format(myVal(Strings.Left(hhR.nurseSTime, 8)), "0000-00-00")
                 dtpNurseTime1.Text = Format(myVal(Mid(hhR.nurseSTime, 9, 4)), "00:00")
-                dtpNurse2.Value = Format(myVal(Left(hhR.nurseETime, 8)), "0000-00-00")
+                dtpNurse2.Value = Format(myVal(Strings.Left(hhR.nurseETime, 8)), "0000-00-00")
                 dtpNurseTime2.Text = Format(myVal(Mid(hhR.nurseETime, 9, 4)), "00:00")
 
                 cmbNurseMeonheo0.Text = hhR.nurseMeonheos(0)
@@ -149,9 +149,9 @@ Partial Public Class HomeHospiceForm
                 dtpSocialTime1.Enabled = True
                 dtpSocialTime2.Enabled = True
 
-                dtpSocial1.Value = Format(myVal(Left(hhR.socialSTime, 8)), "0000-00-00")
+                dtpSocial1.Value = Format(myVal(Strings.Left(hhR.socialSTime, 8)), "0000-00-00")
                 dtpSocialTime1.Text = Format(myVal(Mid(hhR.socialSTime, 9, 4)), "00:00")
-                dtpSocial2.Value = Format(myVal(Left(hhR.socialETime, 8)), "0000-00-00")
+                dtpSocial2.Value = Format(myVal(Strings.Left(hhR.socialETime, 8)), "0000-00-00")
                 dtpSocialTime2.Text = Format(myVal(Mid(hhR.socialETime, 9, 4)), "00:00")
 
                 cmbSocialMeonheo0.Text = hhR.socialMeonheos(0)
@@ -169,9 +169,9 @@ Partial Public Class HomeHospiceForm
                 ' The protocol box is enabled only along with a ticked death fee.
                 chkProtocol.Enabled = True
 
-                dtpDeath1.Value = Format(myVal(Left(hhR.deathSTime, 8)), "0000-00-00")
+                dtpDeath1.Value = Format(myVal(Strings.Left(hhR.deathSTime, 8)), "0000-00-00")
                 dtpDeathTime1.Text = Format(myVal(Mid(hhR.deathSTime, 9, 4)), "00:00")
-                dtpDeath2.Value = Format(myVal(Left(hhR.deathETime, 8)), "0000-00-00")
+                dtpDeath2.Value = Format(myVal(Strings.Left(hhR.deathETime, 8)), "0000-00-00")
                 dtpDeathTime2.Text = Format(myVal(Mid(hhR.deathETime, 9, 4)), "00:00")
 
                 If Trim(hhR.deathProtocol) = "1" Then chkProtocol.Checked = True
@@ -227,7 +227,7 @@ Partial Public Class HomeHospiceForm
             Dim tempName As String = Trim($"{r("emp_name")}")
             ' Each entry is the licence followed by the name. Stored licences are put into
             ' Text directly, so they need not match an entry.
-            Dim empMeonheo As String = pelnodexModCommon.modCommon.HLeft(Trim($"{r("emp_meonheo")}"), 10, False) + " " + tempName
+            Dim empMeonheo As String = cspModCommon.modCommon.HLeft(Trim($"{r("emp_meonheo")}"), 10, False) + " " + tempName
 
             Select Case bCode
                 Case "30"
@@ -344,14 +344,14 @@ Partial Public Class HomeHospiceForm
                 ' A field is a kind digit followed by slash-separated licences. For example,
                 ' "612/34/56/78" gives kind 6 and {"12","34","56"}. The fourth licence is
                 ' dropped by the ReDim below.
-                baseKind = Left(T2(1), 1)
+                baseKind = Strings.Left(T2(1), 1)
                 If Val(baseKind) = 0 Then baseKind = "7"
                 Meonheo = Mid(T2(1), 2)
                 Meonheos = Split(Mid(T2(1), 2), "/")
             End If
         Else
             baseKind = "6"
-            baseKind = Left(T2(0), 1)
+            baseKind = Strings.Left(T2(0), 1)
             If Val(baseKind) = 0 Then baseKind = "6"
             Meonheo = Mid(T2(0), 2)
             Meonheos = Split(Mid(T2(0), 2), "/")

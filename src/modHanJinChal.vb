@@ -1,5 +1,5 @@
 Imports pelnodexCalculateStructure
-Imports pelnodexModCommon.modCommon
+Imports cspModCommon.modCommon
 Imports pelnodexModels
 
 Module modHanJinChal
