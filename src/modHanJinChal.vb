@@ -372,6 +372,7 @@ Module modHanJinChal
         objClass.Juso = wj.juso
         objClass.XRay = wj.Xray
         objClass.GradeCode = jr.Weibgu
+        objClass.Yuhyung = jr.Yuhyung
         objClass.JsugaApplied = jr.Jr8
         objClass.JsugaCode = jr.Jr9
         objClass.Gender = wj.Sex

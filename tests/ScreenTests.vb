@@ -1,0 +1,149 @@
+''' <summary>
+''' The entry points as the host calls them, the screen's Entry and inpatient list, and the two
+''' dialogs it opens, under Xvfb against MariaDB.
+''' </summary>
+Public Class ScreenTests
+    Inherits DbTest
+
+    Private Shared ReadOnly Month As String = Mid(Today, 1, 6)
+
+    Public Sub New()
+        Exec("INSERT INTO doctor VALUES ('81', '김한의', '01', '80', '20200101', ''), ('82', '박한의', '01', '81', '20200101', ''), ('01', '이내과', '01', '01', '20200101', '');
+              INSERT INTO pgauth VALUES ('doc1', '한방진료실'), ('doc1', '한방수납등록'), ('doc1', '한방처방등록');
+              INSERT INTO wj (wj_chart, wj_suname, wj_jumin, wj_sex, wj_birthday, wj_tel, wj_hptel, wj_juso, wj_sagoymd)
+                VALUES ('100', '홍길동', '5001011234567', '1', '19500101', '02-123-4567', '010-1234-5678', '서울시 중구', ''),
+                       ('200', '김영희', '6002022345678', '2', '19600202', '', '', '', '');
+              INSERT INTO bohoja (bhj_chart, bhj_name, bhj_kwange, bhj_tel) VALUES ('100', '홍아들', '자', '010-9999-0000');
+              INSERT INTO misu (ms_chart, ms_restkumak, ms_end) VALUES ('100', 15000, NULL), ('100', 5000, '1');")
+        TableCreate(myCon, "", "qvtesthmis01", "jr" & Month)
+        myCon.Execute("INSERT INTO qvtesthmis01.jr" & Month & " (jr_chart, jr_ymd, jr_weibgu, jr_yuhyung, jr_jinchal, jr_suname, jr_chymd)
+                       VALUES ('100', @Today, '1', '11', '81', '홍길동', '20200101'), ('200', @Today, '2', '11', '82', '김영희', '20200101')", New With {Today})
+    End Sub
+
+    Private Shared Function Screen() As frmHJinchal
+        Return CType(Opened("frmHJinchal"), frmHJinchal)
+    End Function
+
+    Private Shared Function LogCount() As Integer
+        Return Scalar(Of Integer)("SELECT COUNT(*) FROM loginlog")
+    End Function
+
+    <Fact>
+    Public Sub ExamRoom_OpensWithTheCombosFilledAndLogsTheOpening()
+        Ui.Run(Sub()
+                   Call New clsHhanJinChal().hJinChal(myCon, WSREC, WKSREC, "", Doctor())
+                   Dim f = Screen()
+                   Assert.True(f.JINSU)
+                   Assert.Equal("한방진료실", f.PGNAME)
+                   ' Only the Korean-medicine doctors (kwamok 80 and up), the user's room chosen.
+                   Assert.Equal(2, f.cmbJinchal.Items.Count)
+                   Assert.Equal("81", f.cmbJinchal.SelectedValue)
+                   Assert.Equal("01", f.cmbSaup.SelectedValue)
+                   Assert.Equal(f.LogAuto, Scalar(Of Integer)("SELECT ll_auto FROM loginlog WHERE ll_pgname = '한방진료실' AND ll_id = 'doc1'"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExamRoom_WithoutThePagePermissionOpensNothing()
+        Ui.Run(Sub()
+                   Reply("OK")
+                   Call New clsHhanJinChal().hJinChal(myCon, WSREC, WKSREC, "", New userRecord With {.ID = "nurse9", .Name = "최간호", .Bu = "03"})
+                   Assert.Null(Screen())
+                   Assert.Contains("권한", Messages.Single())
+                   Assert.Equal(0, LogCount())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExamRoom_AFailedCertificateLoginOpensNothing()
+        WSREC.Setup30 = "Y"
+        WSREC.Setup32 = "2"
+        Ui.Run(Sub()
+                   Reply("Yes")
+                   Call New clsHhanJinChal().hJinChal(myCon, WSREC, WKSREC, "", Doctor())
+                   Assert.Null(Screen())
+                   Assert.Contains("인증서로그인", Messages.Single())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Payment_OpensInPaymentModeAndShowsTheOpenUnpaidTotal()
+        Ui.Run(Sub()
+                   Call New clsHhanJinChal().hSnEntry(myCon, WSREC, WKSREC, "", Doctor())
+                   Dim f = Screen()
+                   Assert.False(f.JINSU)
+                   Assert.Equal("한방수납등록", f.Text)
+                   f.Entry("01", "2", "200", "11", Today)
+                   Assert.Equal("", f.lblMisu.Text.Replace("미수금 0", ""))
+                   f.Entry("01", "1", "100", "11", Today)
+                   Assert.Equal("미수금 15,000", f.lblMisu.Text)
+                   Assert.Equal(1, LogCount())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Prescription_LoadsTheChartAndReusesTheOpenScreen()
+        Ui.Run(Sub()
+                   Dim entry As New clsHhanJinChal()
+                   entry.hByEntry(myCon, WSREC, WKSREC, "", Doctor(), "01", "1", "100", "11", Today)
+                   Dim f = Screen()
+                   Assert.Equal("홍길동", f.WJ.Suname)
+                   Assert.Equal("100", f.JR.Chart)
+                   Assert.Equal(1, f.frmJd_ib.lvIB.Items.Count)
+                   entry.hByEntry(myCon, WSREC, WKSREC, "", Doctor(), "01", "2", "200", "11", Today)
+                   Assert.Same(f, Screen())
+                   Assert.Equal(1, Application.OpenForms.Cast(Of Form).Count(Function(x) x.Name = "frmHJinchal"))
+                   Assert.Equal("김영희", f.WJ.Suname)
+                   Assert.Equal(1, LogCount())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Entry_AChartMarkedByAnotherComputerLoadsNothing()
+        ChartUsing("01", "1", "100", "홍길동", "11", "81", Today, "이간호")
+        COMNAME = "OTHERPC"
+        Ui.Run(Sub()
+                   Reply("OK")
+                   Dim f As New frmHJinchal
+                   f.Table_Name()
+                   f.FirstSetting(True, Today)
+                   f.Entry("01", "1", "100", "11", Today)
+                   Assert.Null(f.WJ.Chart)
+                   Assert.Equal("", f.lblPatient.Text)
+                   Assert.Contains("'TESTPC'님께서 사용중", Messages.Single())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InpatientList_ListsTheDaysInpatientsAndLoadsTheChosenOne()
+        Ui.Run(Sub()
+                   Dim f As New frmHJinchal
+                   f.Table_Name()
+                   f.FirstSetting(True, Today)
+                   f.Show()
+                   f.frmJd_ib.mSearch()
+                   Dim lv = f.frmJd_ib.lvIB
+                   Assert.Equal({"100"}, lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+                   lv.Items(0).Selected = True
+                   GetType(ListView).GetMethod("OnItemActivate", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lv, {EventArgs.Empty})
+                   Assert.Equal("홍길동", f.WJ.Suname)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PatientDetails_ShowsTheLoadedPatientAndLogsTheViewing()
+        Exec("UPDATE wj SET wj_sagoymd = @d WHERE wj_chart = '100'", New With {.d = Format(Now.AddDays(-9), "yyyyMMdd")})
+        Ui.Run(Sub()
+                   Call New clsHhanJinChal().hByEntry(myCon, WSREC, WKSREC, "", Doctor(), "01", "1", "100", "11", Today)
+                   Dim f = Screen()
+                   f.JR.Yuhyung = "07"
+                   Click(f, "btnWj")
+                   Dim w = Opened("wjForm")
+                   Assert.Equal("500101-1234567", Find(Of Control)(w, "txtJumin").Text)
+                   Assert.Equal("010-1234-5678", Find(Of Control)(w, "txtHpTel").Text)
+                   Assert.Equal(Format(Now.AddDays(-9), "yyyy-MM-dd") & "(10)", Find(Of Control)(w, "txtSagoYmd").Text)
+                   Assert.Contains(" > 홍아들(자) / 010-9999-0000", Find(Of Control)(w, "Meboholist").Text)
+                   Assert.Equal(f.LogAuto, Scalar(Of Integer)("SELECT lal_logauto FROM loginacclog WHERE lal_chart = '100' AND lal_action = '열람' AND lal_id = 'doc1'"))
+               End Sub)
+    End Sub
+End Class
