@@ -147,3 +147,135 @@ Public Class ScreenTests
                End Sub)
     End Sub
 End Class
+
+Public Class HomeHospiceTests
+    Inherits DbTest
+
+    Private Shared ReadOnly Table As String = "qvtesthmis01.jr" & Mid(Today, 1, 6)
+
+    Public Sub New()
+        Exec("INSERT INTO doctor VALUES ('81', '김한의', '01', '80', '20200101', '');
+              INSERT INTO wj (wj_chart, wj_suname) VALUES ('100', '홍길동');
+              INSERT INTO employee VALUES ('N-1001', '간호일', '30', '20200101', '29991231', ''), ('N-1002', '간호이', '30', '20200101', '29991231', ''),
+                                          ('S-2001', '복지일', '31', '20200101', '29991231', '');
+              INSERT INTO bo VALUES ('11111111111', '행복요양원'), ('22222222222', '사랑요양원');
+              INSERT INTO bh VALUES ('100', '11', '20200101', '11111111111');")
+        TableCreate(myCon, "", "qvtesthmis01", "jr" & Mid(Today, 1, 6))
+        myCon.Execute("INSERT INTO " & Table & " (jr_chart, jr_ymd, jr_weibgu, jr_yuhyung, jr_jinchal, jr_suname, jr_chymd) VALUES ('100', @Today, '2', '11', '81', '홍길동', '20200101')", New With {Today})
+    End Sub
+
+    Private Shared Function LoadedScreen() As frmHJinchal
+        Dim f As New frmHJinchal With {.JINSU = True, .HANBANG = True}
+        f.Table_Name()
+        f.FirstSetting(True, Today)
+        f.Entry("01", "2", "100", "11", Today)
+        f.Show()
+        Return f
+    End Function
+
+    Private Shared Function Stored() As String()
+        Dim r = myCon.QueryFirst("SELECT jr_etc7, jr_etc8, jr_etc9 FROM " & Table & " WHERE jr_chart = '100'")
+        Return {r.jr_etc7, r.jr_etc8, r.jr_etc9}
+    End Function
+
+    <Fact>
+    Public Sub HomeHospice_RejectsAnEndBeforeItsStartAndStoresTheConfirmedVisit()
+        Dim d As String = Format(Now, "yyyy-MM-dd")
+        Ui.Run(Sub()
+                   Dim screen = LoadedScreen()
+                   WhenShown("HomeHospiceForm", Sub(f)
+                                                    Find(Of CheckBox)(f, "chkDoctor1").Checked = True
+                                                    Assert.True(Find(Of Control)(f, "dtpDoctor1").Enabled)
+                                                    Find(Of CheckBox)(f, "chkSocial").Checked = True
+                                                    Pick(f, "cmbSocialMeonheo0", 0)
+                                                    Find(Of Control)(f, "dtpDoctorTime1").Text = d & " 10:00"
+                                                    Find(Of Control)(f, "dtpDoctorTime2").Text = d & " 09:30"
+                                                    Find(Of Control)(f, "dtpSocialTime1").Text = d & " 13:00"
+                                                    Find(Of Control)(f, "dtpSocialTime2").Text = d & " 14:30"
+                                                    Click(f, "cmdExit")
+                                                End Sub)
+                   Reply("OK")
+                   WhenShown("HomeHospiceForm", Sub(f)
+                                                    Find(Of Control)(f, "dtpDoctorTime2").Text = d & " 11:30"
+                                                    Click(f, "cmdExit")
+                                                End Sub)
+                   Click(screen, "btnHospice")
+                   Assert.Contains("의사 방문기간을 잘 못 입력하였습니다", Messages.Single())
+                   Dim ymd As String = Today
+                   Assert.Equal({"100010000" & Space(11) & "00",
+                                 ymd & "1000" & ymd & "1130" & vbTab & New String("0"c, 24) & vbTab & New String("0"c, 24) & vbTab & ymd & "1300" & ymd & "1430" & vbTab & New String("0"c, 24),
+                                 "6" & vbTab & "7S-2001"}, Stored())
+                   Assert.Equal(Stored()(0), screen.JR.Etc7)
+                   ' Opened again, the dialog shows what was stored.
+                   WhenShown("HomeHospiceForm", Sub(f)
+                                                    Assert.True(Find(Of CheckBox)(f, "chkSocial").Checked)
+                                                    Assert.Equal("S-2001", Find(Of Control)(f, "cmbSocialMeonheo0").Text)
+                                                    Assert.Equal(d & " 11:30", Format(CType(Find(Of Control)(f, "dtpDoctorTime2"), DateTimePicker).Value, "yyyy-MM-dd HH:mm"))
+                                                    Click(f, "cmdExit")
+                                                End Sub)
+                   Click(screen, "btnHospice")
+                   Assert.Equal("100010000" & Space(11) & "00", Stored()(0))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HomeNursing_FacilityFromTheSearchIsStoredAndOfferedForThePatient()
+        Ui.Run(Sub()
+                   Dim screen = LoadedScreen()
+                   WhenShown("HomeHospiceForm", Sub(f)
+                                                    Pick(f, "cmbMeonheo", 0)
+                                                    Find(Of CheckBox)(f, "chkNurses").Checked = True
+                                                    Pick(f, "cmbMeonheo1", 1)
+                                                    ClickLink(f)
+                                                End Sub)
+                   WhenShown("frmBoSeek", Sub(s)
+                                              Find(Of Control)(s, "txtFind").Text = "사랑"
+                                              Dim lv = Find(Of ListView)(s, "lvBo")
+                                              Assert.Equal(1, lv.Items.Count)
+                                              lv.Items(0).Selected = True
+                                              Click(s, "btnOk")
+                                          End Sub)
+                   WhenShown("HomeHospiceForm", Sub(f)
+                                                    Assert.True(Find(Of CheckBox)(f, "chkSisul").Checked)
+                                                    Assert.Equal("22222222222", Find(Of Control)(f, "txtSisulKiho").Text)
+                                                    Assert.Equal("사랑요양원", Find(Of Control)(f, "txtSisulName").Text)
+                                                    Click(f, "cmdExit")
+                                                End Sub)
+                   Reply("Yes")
+                   Click(screen, "btnNurse")
+                   Assert.Contains("시설기호와 다릅니다", Messages.Single())
+                   Assert.Equal({"000000011" & "22222222222" & "00", New String("0"c, 24) & (vbTab & New String("0"c, 24)) & (vbTab & New String("0"c, 24)) & (vbTab & New String("0"c, 24)) & (vbTab & New String("0"c, 24)), "6N-1002    /N-1001"}, Stored())
+                   Assert.Equal("22222222222", Scalar(Of String)("SELECT bh_okymd FROM bh WHERE bh_chart = '100'"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HomeNursing_ACancelledSearchLeavesTheFacilityAsItWas()
+        Ui.Run(Sub()
+                   Dim screen = LoadedScreen()
+                   WhenShown("HomeHospiceForm", AddressOf ClickLink)
+                   WhenShown("frmBoSeek", Sub(s) Click(s, "btnCancel"))
+                   WhenShown("HomeHospiceForm", Sub(f)
+                                                    Assert.False(Find(Of CheckBox)(f, "chkSisul").Checked)
+                                                    Assert.Equal("", Find(Of Control)(f, "txtSisulKiho").Text)
+                                                    Pick(f, "cmbMeonheo", 0)
+                                                    Click(f, "cmdExit")
+                                                End Sub)
+                   Click(screen, "btnNurse")
+                   Assert.Equal("000000000" & Space(11) & "00", Stored()(0))
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Chooses a licence from the list, as the user would.
+    ''' </summary>
+    Private Shared Sub Pick(ByVal f As Form, ByVal combo As String, ByVal index As Integer)
+        Dim c = Find(Of ComboBox)(f, combo)
+        c.Text = CStr(c.Items(index))
+    End Sub
+
+    Private Shared Sub ClickLink(ByVal f As Form)
+        Dim link = Find(Of LinkLabel)(f, "LinkLabel1")
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+    End Sub
+End Class

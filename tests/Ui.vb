@@ -7,6 +7,7 @@ Imports System.Threading
 ''' </summary>
 Public Module Ui
     Private marshal As Control
+    Private actFailure As Exception
     Private ReadOnly pending As New List(Of KeyValuePair(Of String, Action(Of Form)))
     ''' <summary>
     ''' The texts of the message boxes answered so far.
@@ -33,6 +34,7 @@ Public Module Ui
         Dim failure As Exception = Nothing
         marshal.Invoke(Sub()
                            pending.Clear()
+                           actFailure = Nothing
                            Messages.Clear()
                            Try
                                body()
@@ -44,6 +46,7 @@ Public Module Ui
                                Next
                            End Try
                        End Sub)
+        If actFailure IsNot Nothing Then failure = actFailure
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
@@ -90,6 +93,14 @@ Public Module Ui
         If f Is Nothing Then Exit Sub
         Dim act = pending(0).Value
         pending.RemoveAt(0)
-        act(f)
+        ' Posted, so that a window the act opens runs its own loop while the timer goes on.
+        marshal.BeginInvoke(Sub()
+                                Try
+                                    act(f)
+                                Catch ex As Exception
+                                    If actFailure Is Nothing Then actFailure = ex
+                                    f.Close()
+                                End Try
+                            End Sub)
     End Sub
 End Module

@@ -156,16 +156,16 @@ Namespace cspModCommon
 
         ''' <summary>
         ''' The left part of str that fits in the given bytes of the Korean code page, never
-        ''' splitting a character; fill pads it with spaces to that width.
+        ''' splitting a character, padded with spaces to that width; noPad leaves the padding off.
         ''' </summary>
-        Public Function HLeft(ByVal str As String, ByVal bytes As Integer, ByVal fill As Boolean) As String
+        Public Function HLeft(ByVal str As String, ByVal bytes As Integer, ByVal noPad As Boolean) As String
             Dim enc = Text.Encoding.GetEncoding(949)
             Dim result As String = ""
             For Each ch As Char In str & ""
                 If enc.GetByteCount(result & ch) > bytes Then Exit For
                 result &= ch
             Next
-            If fill Then result &= Space(bytes - enc.GetByteCount(result))
+            If Not noPad Then result &= Space(bytes - enc.GetByteCount(result))
             Return result
         End Function
     End Module
