@@ -643,11 +643,11 @@ Module modHanJinChal
             Msg("예방접종 등록을 하려면 우편번호가 반드시 존재해야 합니다." & vbCrLf & vbCrLf & "우편번호를 등록한후에 사용하세요!")
             IRCheck = False : Exit Function
         End If
-        If Trim(WJ.BirthDay) = "" Or IsDate(Format(WJ.BirthDay, "0000-00-00")) = False Or Len(WJ.BirthDay) < 8 Then
+        If Trim(WJ.BirthDay) = "" Or IsDate(Format(Val(WJ.BirthDay), "0000-00-00")) = False Or Len(WJ.BirthDay) < 8 Then
             Msg("수진자의 생년월일을 확인하세요")
             IRCheck = False : Exit Function
         End If
-        If IsDate(Format(WJ.Lymd, "0000-00-00")) = False Then
+        If IsDate(Format(Val(WJ.Lymd), "0000-00-00")) = False Then
             Msg("최종 수정일자가 날짜타입에 일치 하지 않습니다.")
             IRCheck = False : Exit Function
         End If

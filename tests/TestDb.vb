@@ -5,12 +5,12 @@ Imports MySql.Data.MySqlClient
 
 ''' <summary>
 ''' Sets the globals as the host does and gives every test empty tables: databases qvtest
-''' (WSREC.DBDir), qvtesthmis01 (MisDir + business 01) and cs2002 are made from the shipped
+''' (WSREC.DBDir), qvtesthmis01 (MisDir + business 01), cs2002 and emr are made from the shipped
 ''' schema once, then emptied before each test. QUALEVIK_TEST_DB overrides the connection.
 ''' </summary>
 Public MustInherit Class DbTest
     Private Shared made As Boolean
-    Public Shared ReadOnly Dbs() As String = {"qvtest", "qvtesthmis01", "cs2002"}
+    Public Shared ReadOnly Dbs() As String = {"qvtest", "qvtesthmis01", "cs2002", "emr"}
     Public Shared ReadOnly Today As String = Format(Now, "yyyyMMdd")
 
     Protected Sub New()

@@ -80,7 +80,7 @@ Public Module Ui
     End Function
 
     Public Function Opened(ByVal typeName As String) As Form
-        Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = typeName)
+        Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = typeName OrElse f.Name = typeName)
     End Function
 
     Private Function All(ByVal c As Control) As IEnumerable(Of Control)
