@@ -33,10 +33,10 @@ Module Program
             Case "order" : plugin.hByEntry(myCon, WSREC, WKSREC, folder, user, args(6), args(7), args(8), args(9), args(10))
         End Select
 
-        ' Runs until the last form closes.
+        ' Runs until the last form closes (Mono lists a form it never showed, so only shown ones count).
         Dim context As New ApplicationContext
         Dim watch As New Timer With {.Interval = 300, .Enabled = True}
-        AddHandler watch.Tick, Sub() If Application.OpenForms.Count = 0 Then context.ExitThread()
+        AddHandler watch.Tick, Sub() If Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Visible) Then context.ExitThread()
         Application.Run(context)
     End Sub
 End Module
