@@ -67,6 +67,24 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
+    Public Sub ExamRoom_AsksForASignatureOnlyWhenSetup136Is1()
+        WSREC.Setup240 = "Y"
+        WSREC.Setup136 = "1"
+        Ui.Run(Sub()
+                   Reply("No")
+                   Call New clsHhanJinChal().hJinChal(myCon, WSREC, WKSREC, "", Doctor())
+                   Assert.Equal(2, Screen().EMRSIGN)
+                   Assert.Contains("사인을 하시겠습니까", Messages.Single())
+               End Sub)
+        WSREC.Setup136 = "2"
+        Ui.Run(Sub()
+                   Call New clsHhanJinChal().hJinChal(myCon, WSREC, WKSREC, "", Doctor())
+                   Assert.Equal(1, Screen().EMRSIGN)
+                   Assert.Empty(Messages)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Payment_OpensInPaymentModeAndShowsTheOpenUnpaidTotal()
         Ui.Run(Sub()
                    Call New clsHhanJinChal().hSnEntry(myCon, WSREC, WKSREC, "", Doctor())
@@ -184,6 +202,7 @@ Public Class HomeHospiceTests
         Ui.Run(Sub()
                    Dim screen = LoadedScreen()
                    WhenShown("HomeHospiceForm", Sub(f)
+                                                    Assert.False(Find(Of Control)(f, "dtpDoctor1").Enabled)
                                                     Find(Of CheckBox)(f, "chkDoctor1").Checked = True
                                                     Assert.True(Find(Of Control)(f, "dtpDoctor1").Enabled)
                                                     Find(Of CheckBox)(f, "chkSocial").Checked = True
