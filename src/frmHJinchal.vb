@@ -38,6 +38,11 @@ Public Class frmHJinchal
     ''' </summary>
     Friend JrDir As String = ""
     Friend JrTable As String = ""
+    ''' <summary>
+    ''' A visit table's columns as jrRecord's fields; @saup gives the business.
+    ''' </summary>
+    Friend Const JrColumns As String = "@saup AS Saup, jr_weibgu AS Weibgu, jr_chart AS Chart, jr_ymd AS Ymd, jr_yuhyung AS Yuhyung, jr_jinchal AS Jinchal,
+        jr_suname AS Suname, jr_chymd AS Chymd, jr_8 AS Jr8, jr_9 AS Jr9, jr_etc7 AS Etc7, jr_etc8 AS Etc8, jr_etc9 AS Etc9"
 
     Public Sub New()
         InitializeComponent()
@@ -84,9 +89,7 @@ Public Class frmHJinchal
         Dim table As String = JrTable & Mid(ymd, 1, 6)
         TableCreate(myCon, "", db, table)
         Dim tJr = DpQueryFirst(Of clsCalculateStructure.jrRecord)(myCon,
-            "SELECT @saup AS Saup, jr_weibgu AS Weibgu, jr_chart AS Chart, jr_ymd AS Ymd, jr_yuhyung AS Yuhyung, jr_jinchal AS Jinchal, jr_suname AS Suname, jr_chymd AS Chymd,
-                    jr_8 AS Jr8, jr_9 AS Jr9, jr_etc7 AS Etc7, jr_etc8 AS Etc8, jr_etc9 AS Etc9
-             FROM " & table & " WHERE jr_chart = @chart AND jr_ymd = @ymd AND jr_weibgu = @weibgu AND jr_yuhyung = @yuhyung",
+            "SELECT " & JrColumns & " FROM " & table & " WHERE jr_chart = @chart AND jr_ymd = @ymd AND jr_weibgu = @weibgu AND jr_yuhyung = @yuhyung",
             New With {saup, chart, ymd, weibgu, yuhyung}, db)
         Dim tWj = DpQueryFirst(Of clsCalculateStructure.wjtRecord)(myCon,
             "SELECT wj_chart AS Chart, wj_suname AS Suname, wj_jumin AS Jumin, wj_sex AS Sex, wj_birthday AS BirthDay, wj_tel AS Tel, wj_hptel AS hpTel,

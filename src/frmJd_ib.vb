@@ -17,8 +17,7 @@ Public Class frmJd_ib
         Dim table As String = Main.JrTable & Mid(Main.mYmd, 1, 6)
         TableCreate(myCon, "", db, table)
         Dim visits = myCon.Query(Of clsCalculateStructure.jrRecord)(
-            "SELECT @saup AS Saup, jr_weibgu AS Weibgu, jr_chart AS Chart, jr_ymd AS Ymd, jr_yuhyung AS Yuhyung, jr_jinchal AS Jinchal, jr_suname AS Suname
-             FROM " & db & "." & table & " WHERE jr_ymd = @mYmd AND jr_weibgu = '1' ORDER BY jr_chart",
+            "SELECT " & frmHJinchal.JrColumns & " FROM " & db & "." & table & " WHERE jr_ymd = @mYmd AND jr_weibgu = '1' ORDER BY jr_chart",
             New With {.saup = Main.cmbSaup.SelectedValue & "", Main.mYmd})
         For Each r In visits
             Dim item = lvIB.Items.Add(r.Chart)
