@@ -129,6 +129,13 @@ Public Class frmHJinchal
         lblPatient.Text = ""
     End Sub
 
+    ''' <summary>
+    ''' The screen lists its date's inpatients once it is first shown.
+    ''' </summary>
+    Private Sub frmHJinchal_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        frmJd_ib.mSearch()
+    End Sub
+
     Private Sub btnWj_Click(sender As Object, e As EventArgs) Handles btnWj.Click
         If WJ.Chart Is Nothing Then Exit Sub
         Dim f As New wjForm

@@ -85,15 +85,15 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
-    Public Sub Payment_OpensInPaymentModeAndShowsTheOpenUnpaidTotal()
+    Public Sub Payment_ListsTheInpatientsOnceShownAndShowsTheChosenOnesUnpaidTotal()
         Ui.Run(Sub()
                    Call New clsHhanJinChal().hSnEntry(myCon, WSREC, WKSREC, "", Doctor())
                    Dim f = Screen()
                    Assert.False(f.JINSU)
                    Assert.Equal("한방수납등록", f.Text)
-                   f.Entry("01", "2", "200", "11", Today)
-                   Assert.Equal("", f.lblMisu.Text.Replace("미수금 0", ""))
-                   f.Entry("01", "1", "100", "11", Today)
+                   Dim lv = f.frmJd_ib.lvIB
+                   Assert.Equal({"100"}, lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+                   Activate(lv, 0)
                    Assert.Equal("미수금 15,000", f.lblMisu.Text)
                    Assert.Equal(1, LogCount())
                End Sub)
@@ -142,8 +142,7 @@ Public Class ScreenTests
                    f.frmJd_ib.mSearch()
                    Dim lv = f.frmJd_ib.lvIB
                    Assert.Equal({"100"}, lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
-                   lv.Items(0).Selected = True
-                   GetType(ListView).GetMethod("OnItemActivate", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lv, {EventArgs.Empty})
+                   Activate(lv, 0)
                    Assert.Equal("홍길동", f.WJ.Suname)
                End Sub)
     End Sub

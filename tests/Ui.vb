@@ -75,6 +75,14 @@ Public Module Ui
         b.PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' Chooses the list's item and opens it, as a double-click does.
+    ''' </summary>
+    Public Sub Activate(ByVal lv As ListView, ByVal index As Integer)
+        lv.Items(index).Selected = True
+        GetType(ListView).GetMethod("OnItemActivate", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lv, {EventArgs.Empty})
+    End Sub
+
     Public Function Find(Of T As Control)(ByVal f As Control, ByVal name As String) As T
         Return CType(f.Controls.Find(name, True)(0), T)
     End Function
