@@ -8,6 +8,9 @@ Imports cspModCommon.modCommon
 Module Program
     <STAThread>
     Sub Main(ByVal args As String())
+        If args.Length = 0 Then Console.WriteLine("qualeVikHost.exe ENTRY ID NAME BU SEBU JINCHAL [SAUP WEIBGU CHART YUHYUNG YMD]") : Exit Sub
+        ' Arguments left off are passed as blanks.
+        args = args.Concat(Enumerable.Repeat("", 11)).ToArray()
         Dim s = ConfigurationManager.AppSettings
         myCon = New MySql.Data.MySqlClient.MySqlConnection(ConfigurationManager.ConnectionStrings("qualeVik").ConnectionString)
         myCon.Open()
