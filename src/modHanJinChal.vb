@@ -297,12 +297,12 @@ Module modHanJinChal
     ''' <summary>
     ''' Gu 0 formats the whole value as a number, so 1234567890 becomes 123/4567/890. Gu 1 formats
     ''' characters 5 to 7 followed by "호", so "005" becomes 005호. Empty input and other Gu values
-    ''' return Str unchanged. Non-numeric input makes CInt throw.
+    ''' return Str unchanged. Non-numeric input makes CLng or CInt throw.
     ''' </summary>
     Public Function Bstrim(ByVal Str As String, ByVal Gu As Integer) As String
         If Str <> "" Then
             If Gu = 0 Then
-                Str = Format(CInt(Str), "000/0000/000")
+                Str = Format(CLng(Str), "000/0000/000")
             ElseIf Gu = 1 Then
                 Str = Format(CInt(Mid(Str, 5, 3)), "000호")
             End If
@@ -685,10 +685,10 @@ Module modHanJinChal
                 Myy = Left(Juminnum, 2) '앞 2자리
                 Mymd = Mid(Juminnum, 3, 4)
                 Nowmd = Format(DateTime.Now, "MMdd")
-                ' The two year digits are used as the year itself, so 29 February passes only when
-                ' those digits form a leap year, such as "04". Month "00" or year digits "00" make
-                ' DaysInMonth throw instead of returning False.
-                If Format(Date.DaysInMonth(CInt(Myy), CInt(Mid(Juminnum, 3, 2))), "00") < Mid(Juminnum, 5, 2) Then
+                ' The two year digits are read as a year of the 2000s, so 29 February passes only when
+                ' those digits form a leap year, such as "04" or "00". Month "00" makes DaysInMonth
+                ' throw instead of returning False.
+                If Format(Date.DaysInMonth(2000 + CInt(Myy), CInt(Mid(Juminnum, 3, 2))), "00") < Mid(Juminnum, 5, 2) Then
                     IsJUminNum = False '일이 안맞음
                 End If
                 Gender = Val(Mid(Juminnum, 7, 1))

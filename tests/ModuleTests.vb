@@ -89,6 +89,7 @@ Public Class ModuleTests
     Public Sub IRCheck_PassesAValidRecordAndRefusesEachMissingPart()
         Assert.Equal("", Refusal(Patient()))
         Assert.Equal("", Refusal(Patient("9001015123467")))
+        Assert.Equal("", Refusal(Patient("0002293123454")))
         Dim child = Patient("2501014000003")
         child.BirthDay = "20250101"
         Assert.Contains("보호자 주민번호", Refusal(child))
@@ -246,6 +247,7 @@ Public Class ModuleTests
         Assert.Equal("혈압", Codes.KichoGum0)
         Assert.Equal("D", Codes.KichoGum3)
         Assert.Equal("123/4567/890", Bstrim("1234567890", 0))
+        Assert.Equal("214/8612/345", Bstrim("2148612345", 0))
         Assert.Equal("005호", Bstrim("1234005", 1))
         Assert.Equal("", Bstrim("", 0))
     End Sub
