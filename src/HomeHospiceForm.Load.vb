@@ -5,7 +5,7 @@ Partial Public Class HomeHospiceForm
     ''' Load is raised once, before the form is first shown, and this handler only sets the flag.
     ''' Any statement put ahead of the assignment that throws would leave the flag False.
     ''' </summary>
-    Private Sub frmWDRG_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub HomeHospiceForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         FormLoadChk = True
     End Sub
 End Class

@@ -368,7 +368,7 @@ Partial Public Class HomeHospiceForm
         End Select
     End Function
 
-    Private Sub frmWDRG_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub HomeHospiceForm_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()
     End Sub
     Private Sub sisulSeek()
