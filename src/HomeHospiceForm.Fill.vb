@@ -179,12 +179,12 @@ Partial Public Class HomeHospiceForm
 
             End If
 
-            If Trim(hhR.mangageAdd) = "1" Then
+            If Trim(hhR.manageAdd) = "1" Then
                 chk통합환자관리료산정.Checked = True
                 ' The initial-assessment box is enabled only when the management fee is
                 ' stored.
                 chk초기평가및계획.Enabled = True
-                chk초기평가및계획.Checked = (Trim(hhR.mangageFirstExist) = "1")
+                chk초기평가및계획.Checked = (Trim(hhR.manageFirstExist) = "1")
             End If
 
         End If
@@ -282,11 +282,11 @@ Partial Public Class HomeHospiceForm
         r.deathProtocol = Mid(jrEtc7, 7, 1)
         If Trim(r.deathProtocol) <> "1" Then r.deathProtocol = "0"
 
-        r.mangageAdd = Mid(jrEtc7, 21, 1)
-        If Trim(r.mangageAdd) <> "1" Then r.mangageAdd = "0"
+        r.manageAdd = Mid(jrEtc7, 21, 1)
+        If Trim(r.manageAdd) <> "1" Then r.manageAdd = "0"
 
-        r.mangageFirstExist = Mid(jrEtc7, 22, 1)
-        If Trim(r.mangageFirstExist) <> "1" Then r.mangageFirstExist = "0"
+        r.manageFirstExist = Mid(jrEtc7, 22, 1)
+        If Trim(r.manageFirstExist) <> "1" Then r.manageFirstExist = "0"
 
         ' jrEtc8 must split on tabs into exactly five fields, in the order doctor, nurse,
         ' death, social, traffic. This differs from the flag order. With any other count,

@@ -51,9 +51,9 @@ Partial Public Class HomeHospiceForm
         Public sisulKiho As String
         Public sisulName As String
         '의료급여 통합환자관리료 산정
-        Public mangageAdd As String
+        Public manageAdd As String
         '의료급여 통합환자관리료 산정 초기평가및계획
-        Public mangageFirstExist As String
+        Public manageFirstExist As String
 
         Sub Initialize()
             baseKind = "6"
@@ -86,8 +86,8 @@ Partial Public Class HomeHospiceForm
             Sisul = "0"
             sisulKiho = ""
             sisulName = ""
-            mangageAdd = "0"
-            mangageFirstExist = "0"
+            manageAdd = "0"
+            manageFirstExist = "0"
         End Sub
     End Structure
 
@@ -104,7 +104,7 @@ Partial Public Class HomeHospiceForm
         ' AddCodes is a fixed 22-character layout. Positions 1-9 are the single-character flags in
         ' this order, 10-20 hold the facility code space-padded or cut to 11 by LSet, and 21-22
         ' hold the two management flags. Adding or reordering a part shifts every later position.
-        AddCodes = hhR.doctorFirstAdd + hhR.doctorSecondAdd + hhR.nurseAdd + hhR.deathAdd + hhR.socialAdd + hhR.trafficAdd + hhR.deathProtocol + hhR.Nurses + hhR.Sisul + LSet(hhR.sisulKiho, 11) + hhR.mangageAdd + hhR.mangageFirstExist
+        AddCodes = hhR.doctorFirstAdd + hhR.doctorSecondAdd + hhR.nurseAdd + hhR.deathAdd + hhR.socialAdd + hhR.trafficAdd + hhR.deathProtocol + hhR.Nurses + hhR.Sisul + LSet(hhR.sisulKiho, 11) + hhR.manageAdd + hhR.manageFirstExist
         ' Five periods separated by tabs, each a 12-character start followed by a 12-character
         ' end, so 24 characters each. A period that was not entered stays as 24 zeros.
         VisitTimes = hhR.doctorSTime + hhR.doctorETime + vbTab + hhR.nurseSTime + hhR.nurseETime + vbTab + hhR.deathSTime + hhR.deathETime + vbTab + hhR.socialSTime + hhR.socialETime + vbTab + hhR.trafficSTime + hhR.trafficETime
@@ -341,10 +341,10 @@ Partial Public Class HomeHospiceForm
                     hhR.deathProtocol = "1"
                 End If
             End If
-            hhR.mangageAdd = If(Me.chk통합환자관리료산정.Checked = True, "1", "0")
+            hhR.manageAdd = If(Me.chk통합환자관리료산정.Checked = True, "1", "0")
             ' Initial assessment counts only when management is checked. A box left checked while
             ' disabled is ignored.
-            hhR.mangageFirstExist = If(hhR.mangageAdd = "1" AndAlso Me.chk초기평가및계획.Checked = True, "1", "0")
+            hhR.manageFirstExist = If(hhR.manageAdd = "1" AndAlso Me.chk초기평가및계획.Checked = True, "1", "0")
         End If
         Return True
     End Function

@@ -309,14 +309,14 @@ Module modHanJinChal
         End If
         Return Str
     End Function
-    Public Function ConvertToRbg(ByVal HexColor As String) As Color
+    Public Function ConvertToRgb(ByVal HexColor As String) As Color
         Dim sRed, sGreen, sBlue As String : sRed = "" : sGreen = "" : sBlue = ""
         HexColor = Replace(HexColor, "#", "")
         ' "#FF8000" and "FF8000" both give 255, 128, 0.
         sRed = Val("&H" & Mid(HexColor, 1, 2))
         sGreen = Val("&H" & Mid(HexColor, 3, 2))
         sBlue = Val("&H" & Mid(HexColor, 5, 2))
-        ConvertToRbg = Color.FromArgb(sRed, sGreen, sBlue)
+        ConvertToRgb = Color.FromArgb(sRed, sGreen, sBlue)
     End Function
     ''' <summary>
     ''' computer_bigo's first two characters must equal Bu. For "06", seBu must match characters 3
