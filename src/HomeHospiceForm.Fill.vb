@@ -255,7 +255,6 @@ Partial Public Class HomeHospiceForm
     ''' </summary>
     Private Function jrToType(jrEtc7 As String, jrEtc8 As String, jrEtc9 As String) As homeHospiceRecord
         Dim r As homeHospiceRecord = New homeHospiceRecord
-        Dim returnR As homeHospiceRecord = New homeHospiceRecord
         r.Initialize()
 
         r.doctorFirstAdd = Mid(jrEtc7, 1, 1)
@@ -321,9 +320,7 @@ Partial Public Class HomeHospiceForm
             If Trim(r.trafficETime) = "" Then r.trafficETime = "000000000000"
         End If
 
-        returnR = r
-
-        Return returnR
+        Return r
     End Function
     ''' <summary>
     ''' baseKind and Meonheo are passed by value, so the caller's fields do not change. Only the
@@ -367,13 +364,7 @@ Partial Public Class HomeHospiceForm
         ' Acts only after FormLoadChk is set. During loading, homeHospiceDisplay sets Enabled
         ' itself.
         If FormLoadChk Then
-            Dim isEnabled As Boolean
-            If chkDeath.Checked Then
-                isEnabled = True
-            Else
-                isEnabled = False
-            End If
-            deathEnabled(isEnabled)
+            deathEnabled(chkDeath.Checked)
         End If
     End Sub
     Private Sub deathEnabled(nEnabled As Boolean)
@@ -385,14 +376,8 @@ Partial Public Class HomeHospiceForm
     End Sub
     Private Sub chkDoctor1_CheckedChanged(sender As Object, e As EventArgs) Handles chkDoctor2.CheckedChanged, chkDoctor1.CheckedChanged
         If FormLoadChk Then
-            Dim isEnabled As Boolean
             ' The doctor inputs stay enabled while either doctor box is ticked.
-            If chkDoctor1.Checked Or chkDoctor2.Checked Then
-                isEnabled = True
-            Else
-                isEnabled = False
-            End If
-            doctorEnabled(isEnabled)
+            doctorEnabled(chkDoctor1.Checked Or chkDoctor2.Checked)
         End If
     End Sub
     Private Sub doctorEnabled(nEnabled As Boolean)

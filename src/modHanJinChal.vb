@@ -1102,18 +1102,12 @@ Module modHanJinChal
     ''' Nothing, which gives False.
     ''' </summary>
     Public Function JrExist(ByVal chart As String, ByVal ymd As String, ByVal saup As String, ByVal hanbang As Boolean, ByVal jrtable As String) As Boolean
-        Dim result As Boolean = False
         Dim dirCase As String = If(hanbang, WSREC.MisDir, WSREC.JinryoDir) & saup
         Dim sqlCmd As String = String.Format(" SELECT 1 FROM {0} WHERE jr_chart = @chart AND jr_ymd = @ymd ", jrtable & Mid(ymd, 1, 6))
         Dim temp As String = DpQueryFirst(Of String)(myCon, sqlCmd,
                     New With {chart, ymd}, dirCase)
 
-        If temp Is Nothing Then
-            result = False
-        Else
-            result = True
-        End If
-        Return result
+        Return temp IsNot Nothing
     End Function
     ''' <summary>
     ''' Holidays are stored under business "00", so one row applies to every business.
