@@ -290,7 +290,7 @@ Partial Public Class HomeHospiceForm
         ' jrEtc8 must split on tabs into exactly five fields, in the order doctor, nurse,
         ' death, social, traffic. This differs from the flag order. With any other count,
         ' every time keeps its Initialize value.
-        Dim T1() As String = Split(jrEtc8, Chr(9))
+        Dim T1() As String = Split(jrEtc8, vbTab)
         If UBound(T1) = 4 Then
             ' Each field holds two 12-character stamps: start at 1-12 and end at 13-24, shaped
             ' yyyyMMddHHmm. A blank stamp becomes twelve zeros.
@@ -327,7 +327,7 @@ Partial Public Class HomeHospiceForm
     ''' returned array carries results.
     ''' </summary>
     Private Function meonheoSlice(jrEtc9 As String, baseKind As String, Meonheo As String, Optional isSisul As Boolean = False) As String()
-        Dim T2() As String = Split(jrEtc9, Chr(9))
+        Dim T2() As String = Split(jrEtc9, vbTab)
 
         Dim Meonheos() As String = Nothing
         ' Sizes the array to three entries so callers can always index 0 to 2, even when the
